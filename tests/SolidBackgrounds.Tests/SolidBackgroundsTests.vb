@@ -28,21 +28,21 @@ Public Class SolidBackgroundsTests
         Using form As New Form1()
             form.Show()
             Application.DoEvents()
-            Dim panel = Snapshot(form, "ThemedPanel1")
             Dim box = form.Controls.Find("ThemedGroupBox1", True)(0)
-            Dim solid = panel.GetPixel(panel.Width - 1, panel.Height - 1).ToArgb()
-            Assert.NotEqual(form.BackColor.ToArgb(), solid)
-            For x = box.Right + 1 To panel.Width - 1 Step 9
-                For y = 0 To panel.Height - 1 Step 9
-                    Assert.Equal(solid, panel.GetPixel(x, y).ToArgb())
+            Using panel = Snapshot(form, "ThemedPanel1"), boxImage = Snapshot(form, "ThemedGroupBox1"),
+                  header = Snapshot(form, "GradientFormHeader1")
+                Dim solid = panel.GetPixel(panel.Width - 1, panel.Height - 1).ToArgb()
+                Assert.NotEqual(form.BackColor.ToArgb(), solid)
+                For x = box.Right + 1 To panel.Width - 1 Step 9
+                    For y = 0 To panel.Height - 1 Step 9
+                        Assert.Equal(solid, panel.GetPixel(x, y).ToArgb())
+                    Next
                 Next
-            Next
-            Dim boxImage = Snapshot(form, "ThemedGroupBox1")
-            Dim body = boxImage.GetPixel(box.Width \ 2, box.Height \ 2).ToArgb()
-            Assert.NotEqual(body, boxImage.GetPixel(box.Width \ 2, 8).ToArgb())
-            Assert.NotEqual(body, boxImage.GetPixel(box.Width \ 2, box.Height - 1).ToArgb())
-            Dim header = Snapshot(form, "GradientFormHeader1")
-            Assert.NotEqual(header.GetPixel(0, 5).ToArgb(), header.GetPixel(header.Width - 1, 5).ToArgb())
+                Dim body = boxImage.GetPixel(box.Width \ 2, box.Height \ 2).ToArgb()
+                Assert.NotEqual(body, boxImage.GetPixel(box.Width \ 2, 8).ToArgb())
+                Assert.NotEqual(body, boxImage.GetPixel(box.Width \ 2, box.Height - 1).ToArgb())
+                Assert.NotEqual(header.GetPixel(0, 5).ToArgb(), header.GetPixel(header.Width - 1, 5).ToArgb())
+            End Using
         End Using
     End Sub
 
